@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" CodeFile="DailyStatementdetailed.aspx.vb"
+<%@ Page Language="VB" AutoEventWireup="false" CodeBehind="DailyStatementdetailed.aspx.vb"
     Inherits="Pharmacy_DailyStatementdetailed" Debug="true" %>
 
 <!DOCTYPE html PUBLIC "-//W3C//DTD XHTML 1.0 Transitional//EN" "http://www.w3.org/TR/xhtml1/DTD/xhtml1-transitional.dtd">
@@ -12,6 +12,13 @@
    
     <link rel="stylesheet" href="../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css"
         type="text/css" />
+    <script src="../jqueryui/js/jquery.min.js" type="text/javascript"></script>
+    <script src="../jqueryui/js/jquery-ui.min.js" type="text/javascript"></script>
+    <script type="text/javascript">
+        function dateload() {
+            $("#txtfrom, #txtto").datepicker();
+        }
+    </script>
 </head>
 <body>
     <form id="form1" runat="server">
